@@ -162,7 +162,7 @@ Public Class EasyDumpOracle
                 End If
             Next
 
-            If nLoop = 100 Then
+            If nLoop > 100 Then
                 Return
             End If
 
