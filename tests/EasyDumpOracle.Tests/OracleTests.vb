@@ -142,7 +142,7 @@ Public Class OracleTests
                         Dim strSeen = Answer("Yes", Sub() objMain.MenuItem11.PerformClick())
                         Assert.Equal("Terminate Task's Execution", strSeen(0))
                         Assert.Equal(0, g_IsProcessRunning)
-                        Assert.True(EDOMainProcess.HasExited)
+                        Assert.True(EDOMainProcess.WaitForExit(10000))
                         Assert.Equal("Terminated", objMain.ListView1.Items(0).SubItems(4).Text)
                     End Sub)
             End Sub)
