@@ -14,11 +14,7 @@ Public Class OracleTests
         Return IO.Path.Combine(strFolder, "stubs", "bin")
     End Function
 
-    Private Shared Function Forms() As Global.EasyDumpOracle.My.MyProject.MyForms
-        Return Global.EasyDumpOracle.My.MyProject.Forms
-    End Function
-
-    ' A new empty folder, and its path as the README says to write it, with backslashes.
+    ' A new empty folder under the temporary folder.
     Private Shared Function NewFolder(ByVal strName As String) As String
         Dim strFolder As String = IO.Path.Combine(IO.Path.GetTempPath(), strName)
         If IO.Directory.Exists(strFolder) Then IO.Directory.Delete(strFolder, True)
@@ -71,16 +67,7 @@ Public Class OracleTests
             Sub()
                 Run(Sub()
                         Dim objMain = MainWindow()
-                        objMain.MenuItem7.PerformClick()
-                        With Forms().frmExportTaskWizard
-                            .txtExpTaskName.Text = "daily"
-                            .txtExpTaskDBUser.Text = "scott"
-                            .txtExpTaskDBPass.Text = "tiger"
-                            .txtExpTaskDBInst.Text = "orcl"
-                            .txtExpTaskFilename.Text = strDump
-                            .chkExpRows.Checked = False
-                            .Button4.PerformClick()
-                        End With
+                        NewExport(objMain, "daily", strDump, Sub(w) w.chkExpRows.Checked = False)
                         SelectTask(objMain, "daily")
                         ClickToolBar(objMain, "Run")
                         WaitFor(Function() Not g_thread.IsAlive, "the export did not end")
@@ -91,17 +78,15 @@ Public Class OracleTests
                         Assert.Contains("scott/*****@orcl", objMain.TextBox1.Text)
                         Assert.Contains("Export terminated successfully", objMain.TextBox1.Text)
 
-                        objMain.MenuItem8.PerformClick()
-                        With Forms().frmImportTaskWizard
-                            .txtImpTaskName.Text = "restore"
-                            .txtImpTaskDBUser.Text = "hr"
-                            .txtImpTaskDBPass.Text = "hr"
-                            .txtImpTaskDBInst.Text = "orcl"
-                            .txtImpTaskDBFromUser.Text = "scott"
-                            .txtImpTaskDBToUser.Text = "hr"
-                            .txtImpTaskDBFileName.Text = strDump
-                            .Button4.PerformClick()
-                        End With
+                        NewImport(objMain, "restore",
+                            Sub(w)
+                                w.txtImpTaskDBUser.Text = "hr"
+                                w.txtImpTaskDBPass.Text = "hr"
+                                w.txtImpTaskDBInst.Text = "orcl"
+                                w.txtImpTaskDBFromUser.Text = "scott"
+                                w.txtImpTaskDBToUser.Text = "hr"
+                                w.txtImpTaskDBFileName.Text = strDump
+                            End Sub)
                         SelectTask(objMain, "restore")
                         objMain.MenuItem31.PerformClick()
                         WaitFor(Function() Not g_thread.IsAlive, "the import did not end")

@@ -4,10 +4,6 @@ Imports EasyDumpOracle.Module1
 ' the wizards' file buttons.
 Public Class TaskListTests
 
-    Private Shared Function Forms() As Global.EasyDumpOracle.My.MyProject.MyForms
-        Return Global.EasyDumpOracle.My.MyProject.Forms
-    End Function
-
     <Fact>
     Public Sub StartShowsTheTasksSavedInEdoDat()
         Run(Sub()
@@ -64,12 +60,8 @@ Public Class TaskListTests
                 Dim objMain = MainWindow()
                 NewExport(objMain, "daily")
                 For Each strName As String In {"", "daily"}
-                    objMain.MenuItem7.PerformClick()
-                    Forms().frmExportTaskWizard.txtExpTaskName.Text = strName
-                    Dim strExport = Answer("OK", Sub() Forms().frmExportTaskWizard.Button4.PerformClick())
-                    objMain.MenuItem8.PerformClick()
-                    Forms().frmImportTaskWizard.txtImpTaskName.Text = strName
-                    Dim strImport = Answer("OK", Sub() Forms().frmImportTaskWizard.Button4.PerformClick())
+                    Dim strExport = Answer("OK", Sub() NewExport(objMain, strName))
+                    Dim strImport = Answer("OK", Sub() NewImport(objMain, strName))
                     Dim strExpected = If(strName = "", "The task with an empty name is invalid", "The task with the same name already exists")
                     Assert.Equal(strExpected, strExport(1))
                     Assert.Equal(strExpected, strImport(1))
@@ -83,10 +75,7 @@ Public Class TaskListTests
         Run(Sub()
                 Dim objMain = MainWindow()
                 NewExport(objMain, "daily")
-                objMain.MenuItem8.PerformClick()
-                Forms().frmImportTaskWizard.txtImpTaskName.Text = "restore"
-                Forms().frmImportTaskWizard.txtImpTaskDBToUser.Text = "hr"
-                Forms().frmImportTaskWizard.Button4.PerformClick()
+                NewImport(objMain, "restore", Sub(w) w.txtImpTaskDBToUser.Text = "hr")
 
                 SelectTask(objMain, "daily")
                 Raise(objMain.TreeView1, "OnDoubleClick", EventArgs.Empty)
@@ -141,26 +130,18 @@ Public Class TaskListTests
     Public Sub ClosingSavesEveryFieldForTheNextStartAndRemovesAnEmptyList()
         Run(Sub()
                 Dim objMain = MainWindow()
-                objMain.MenuItem7.PerformClick()
-                With Forms().frmExportTaskWizard
-                    .txtExpTaskName.Text = "daily"
-                    .txtExpTaskDesc.Text = "every night"
-                    .txtExpTaskDBUser.Text = "scott"
-                    .txtExpTaskDBPass.Text = "tiger"
-                    .txtExpTaskDBInst.Text = "orcl"
-                    .txtExpTaskFilename.Text = "\dumps\full.dmp"
-                    .txtExpParFileName.Text = "\dumps\full.par"
-                    .chkExpRows.Checked = False
-                    .chkExpTriggers.Checked = False
-                    .Button4.PerformClick()
-                End With
-                objMain.MenuItem8.PerformClick()
-                With Forms().frmImportTaskWizard
-                    .txtImpTaskName.Text = "restore"
-                    .txtImpTaskDBFromUser.Text = "scott"
-                    .txtImpTaskDBToUser.Text = "hr"
-                    .Button4.PerformClick()
-                End With
+                NewExport(objMain, "daily", "\dumps\full.dmp",
+                    Sub(w)
+                        w.txtExpTaskDesc.Text = "every night"
+                        w.txtExpParFileName.Text = "\dumps\full.par"
+                        w.chkExpRows.Checked = False
+                        w.chkExpTriggers.Checked = False
+                    End Sub)
+                NewImport(objMain, "restore",
+                    Sub(w)
+                        w.txtImpTaskDBFromUser.Text = "scott"
+                        w.txtImpTaskDBToUser.Text = "hr"
+                    End Sub)
                 Dim objSaved As EdoTask() = {g_arr_EdoTask(1), g_arr_EdoTask(2)}
                 objMain.MenuItem2.PerformClick()
                 Assert.True(IO.File.Exists(DatFile))

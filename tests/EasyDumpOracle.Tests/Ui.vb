@@ -31,9 +31,14 @@ Module Ui
         If failure IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(failure).Throw()
     End Sub
 
+    ' The program's default form instances, as its own code reaches them.
+    Public Function Forms() As Global.EasyDumpOracle.My.MyProject.MyForms
+        Return Global.EasyDumpOracle.My.MyProject.Forms
+    End Function
+
     ' The main window, opened as the program's start opens it.
     Public Function MainWindow() As Global.EasyDumpOracle.EasyDumpOracle
-        Dim objMain As Global.EasyDumpOracle.EasyDumpOracle = Global.EasyDumpOracle.My.MyProject.Forms.EasyDumpOracle
+        Dim objMain As Global.EasyDumpOracle.EasyDumpOracle = Forms().EasyDumpOracle
         objMain.Show()
         Return objMain
     End Function
@@ -109,18 +114,29 @@ Module Ui
         objMain.TreeView1.SelectedNode = objMain.TreeView1.Nodes(0).Nodes.Cast(Of TreeNode)().First(Function(n) n.Text = strName)
     End Sub
 
-    ' Saves a new export task through the wizard that New Export opens from the Tasks menu.
-    Public Function NewExport(ByVal objMain As Global.EasyDumpOracle.EasyDumpOracle, ByVal strName As String, Optional ByVal strFile As String = "") As Global.EasyDumpOracle.frmExportTaskWizard
+    ' Saves a new export task through the wizard that New Export opens from the Tasks menu; fill
+    ' sets any other field before Save.
+    Public Sub NewExport(ByVal objMain As Global.EasyDumpOracle.EasyDumpOracle, ByVal strName As String, Optional ByVal strFile As String = "", Optional ByVal fill As Action(Of Global.EasyDumpOracle.frmExportTaskWizard) = Nothing)
         objMain.MenuItem7.PerformClick()
-        Dim objWizard As Global.EasyDumpOracle.frmExportTaskWizard = Global.EasyDumpOracle.My.MyProject.Forms.frmExportTaskWizard
+        Dim objWizard As Global.EasyDumpOracle.frmExportTaskWizard = Forms().frmExportTaskWizard
         objWizard.txtExpTaskName.Text = strName
         objWizard.txtExpTaskDBUser.Text = "scott"
         objWizard.txtExpTaskDBPass.Text = "tiger"
         objWizard.txtExpTaskDBInst.Text = "orcl"
         objWizard.txtExpTaskFilename.Text = strFile
+        If fill IsNot Nothing Then fill(objWizard)
         objWizard.Button4.PerformClick()
-        Return objWizard
-    End Function
+    End Sub
+
+    ' Saves a new import task through the wizard that New Import opens from the Tasks menu; fill
+    ' sets any other field before Save.
+    Public Sub NewImport(ByVal objMain As Global.EasyDumpOracle.EasyDumpOracle, ByVal strName As String, Optional ByVal fill As Action(Of Global.EasyDumpOracle.frmImportTaskWizard) = Nothing)
+        objMain.MenuItem8.PerformClick()
+        Dim objWizard As Global.EasyDumpOracle.frmImportTaskWizard = Forms().frmImportTaskWizard
+        objWizard.txtImpTaskName.Text = strName
+        If fill IsNot Nothing Then fill(objWizard)
+        objWizard.Button4.PerformClick()
+    End Sub
 
     ' The names of the task nodes under the tree's root.
     Public Function TreeTasks(ByVal objMain As Global.EasyDumpOracle.EasyDumpOracle) As String()
