@@ -14,8 +14,9 @@ Public Class EasyDumpOracle
 
     Private Sub MenuItem10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem10.Click
         ' Only one task may run at a time, because EDOMainProcess, g_thread and objlistitem are
-        ' single shared instances that a second run would overwrite.
-        If g_IsProcessRunning = 1 Then
+        ' single shared instances that a second run would overwrite. The thread is checked too,
+        ' because the flag is set only once the thread has started the tool.
+        If g_IsProcessRunning = 1 Or (g_thread IsNot Nothing AndAlso g_thread.IsAlive) Then
             MsgBox("A task is running... " + vbNewLine & " Please press Ok button " + vbNewLine & " and wait until it'll be finished.", MsgBoxStyle.Exclamation, "Please wait...")
             Return
         End If
@@ -97,16 +98,16 @@ Public Class EasyDumpOracle
     Private Sub BackgroundProcess()
 
 
-        ' Any exception on this thread ends up in the empty catch block, including the
-        ' ThreadAbortException raised by TerminateTheTask. That exception is rethrown
-        ' automatically when the catch block ends.
+        ' The ThreadAbortException raised by TerminateTheTask ends up in its empty catch block and
+        ' is rethrown automatically when the block ends. Any other exception is shown in the
+        ' Message tab.
+        Dim strUserPass As String = ""
         Try
 
             ' In aceasta bucla minunata Cautam in toate taskurile din lista care este numele acelui task
             ' Dupa care aducem toata informatia de la acel task
             Dim nLoop As Integer = 0
             Dim strUserName As String = ""
-            Dim strUserPass As String = ""
             Dim strTaskInstance As String = ""
             Dim strTaskFileName As String = ""
             Dim strFromUser As String = ""
@@ -122,8 +123,7 @@ Public Class EasyDumpOracle
             Dim intIS_Triggers As Integer = 0
             Dim strTaskParFile As String = ""
 
-            ' UseShellExecute must be False, or the standard output and error streams cannot be
-            ' redirected.
+            ' UseShellExecute must be False, or the standard error stream cannot be redirected.
             EDOMainProcess.StartInfo.UseShellExecute = False
             For nLoop = 1 To 100 Step 1
                 If String.Compare(g_arr_EdoTask(nLoop).edotsk_TaskName, g_curr_TreeItem) = 0 Then
@@ -236,7 +236,8 @@ Public Class EasyDumpOracle
             EDOMainProcess.StartInfo.WindowStyle = ProcessWindowStyle.Hidden
             EDOMainProcess.StartInfo.CreateNoWindow = True
             EDOMainProcess.StartInfo.RedirectStandardError = True
-            EDOMainProcess.StartInfo.RedirectStandardOutput = True
+            ' Standard output is not read, so it is not redirected: a full pipe would block the tool.
+            EDOMainProcess.StartInfo.RedirectStandardOutput = False
             ' Fire rulam scriptul
             EDOMainProcess.Start()
             ' The flag is set only after Start succeeds. The Run, Delete, Terminate and close
@@ -263,8 +264,10 @@ Public Class EasyDumpOracle
             UpdateFileSizeForNewCreatedFile(strTaskFileName)
 
 
+        Catch e As Threading.ThreadAbortException
         Catch e As Exception
             ' Eroare care ar putea sa apara in faza de instantiere
+            SetText(e.Message.Replace("/" + strUserPass + "@", "/*****@") + vbNewLine)
         End Try
 
     End Sub
@@ -709,16 +712,16 @@ Public Class EasyDumpOracle
             Return
         End If
 
-        ' Abort ends the reader thread first, and Join waits until it has actually finished. Only
-        ' then is the tool process killed.
+        ' Abort asks the reader thread to end, and the kill closes the pipe that it may be
+        ' blocked on, so that Join can wait until it has actually finished.
         If g_thread.IsAlive Then
             g_thread.Abort()
-            g_thread.Join()
         End If
 
         If Not EDOMainProcess.HasExited Then
             EDOMainProcess.Kill()
         End If
+        g_thread.Join()
         g_IsProcessRunning = 0
 
         ' This appends to the current row as its next subitem, after whatever start time is

@@ -14,9 +14,14 @@ Public Class frmExportTaskWizard
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
 
-        ' The connection string is built from the three fields exactly as typed, with
-        ' Unicode=True.
-        OracleConnection1.ConnectionString = "Data Source=" + Me.txtExpTaskDBInst.Text + ";User ID=" + Me.txtExpTaskDBUser.Text + ";Unicode=True; Password=" + Me.txtExpTaskDBPass.Text
+        ' The connection string is built from the three fields, with Unicode=True. The builder
+        ' quotes a field that holds ";" or "=", so it stays one value.
+        Dim objBuilder As New System.Data.Common.DbConnectionStringBuilder()
+        objBuilder("Data Source") = Me.txtExpTaskDBInst.Text
+        objBuilder("User ID") = Me.txtExpTaskDBUser.Text
+        objBuilder("Unicode") = "True"
+        objBuilder("Password") = Me.txtExpTaskDBPass.Text
+        OracleConnection1.ConnectionString = objBuilder.ConnectionString
 
         Dim is_error_cnn As Integer = 0
         Try
@@ -112,7 +117,7 @@ Public Class frmExportTaskWizard
                     Exit For
                 End If
             Next
-            ' When all 100 slots are taken, nothing is stored and the dialog still closes below.
+            ' When all 100 slots are taken, nothing is stored and the dialog stays open.
             If (new_index <> -1) Then
                 g_arr_EdoTask(new_index).edotsk_TaskID = new_index
                 g_arr_EdoTask(new_index).edotsk_TaskName = txtExpTaskName.Text
@@ -150,6 +155,9 @@ Public Class frmExportTaskWizard
                 g_arr_EdoTask(new_index).edotsk_TaskParFile = Me.txtExpParFileName.Text
 
                 RefreshTree()
+            Else
+                MsgBox("All 100 tasks are in use", MsgBoxStyle.Critical, "Please delete a task first")
+                Exit Sub
             End If
         End If
         Me.Close()

@@ -61,7 +61,7 @@ Partial Public Class frmImportTaskWizard
                 End If
             Next i
 
-            ' When all 100 slots are taken, nothing is stored and the dialog still closes.
+            ' When all 100 slots are taken, nothing is stored and the dialog stays open.
             If iNewIndex <> -1 Then
 
                 ' The slot index doubles as the task ID, so slot 7 gets ID 7.
@@ -80,6 +80,9 @@ Partial Public Class frmImportTaskWizard
                 g_arr_EdoTask(iNewIndex).edotsk_TaskToUser = Me.txtImpTaskDBToUser.Text
 
                 Call Module1.RefreshTree()
+            Else
+                MsgBox("All 100 tasks are in use", MsgBoxStyle.Critical, "Please delete a task first")
+                Exit Sub
             End If
 
         End If
@@ -104,8 +107,12 @@ Partial Public Class frmImportTaskWizard
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-        Me.OracleConnection1.ConnectionString = "Data Source=" & Me.txtImpTaskDBInst.Text & _
-                                                ";User ID=" & Me.txtImpTaskDBUser.Text & ";Unicode=True; Password=" & Me.txtImpTaskDBPass.Text
+        Dim objBuilder As New System.Data.Common.DbConnectionStringBuilder()
+        objBuilder("Data Source") = Me.txtImpTaskDBInst.Text
+        objBuilder("User ID") = Me.txtImpTaskDBUser.Text
+        objBuilder("Unicode") = "True"
+        objBuilder("Password") = Me.txtImpTaskDBPass.Text
+        Me.OracleConnection1.ConnectionString = objBuilder.ConnectionString
 
         Dim error_flag As Integer = 0
 

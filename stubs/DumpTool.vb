@@ -52,8 +52,12 @@ Module DumpTool
             strPassword = strLogon.Substring(nSlash + 1)
             strLogon = strLogon.Substring(0, nSlash)
         End If
+        Dim objBuilder As New System.Data.Common.DbConnectionStringBuilder()
+        objBuilder("Data Source") = strInstance
+        objBuilder("User ID") = strLogon
+        objBuilder("Password") = strPassword
         Dim objConnection As New System.Data.OracleClient.OracleConnection()
-        objConnection.ConnectionString = "Data Source=" + strInstance + ";User ID=" + strLogon + ";Password=" + strPassword
+        objConnection.ConnectionString = objBuilder.ConnectionString
         Try
             objConnection.Open()
         Catch excp As Exception
