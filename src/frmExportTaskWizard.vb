@@ -8,7 +8,7 @@ Public Class frmExportTaskWizard
         Me.Close()
     End Sub
 
-    Private Sub Form2_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmExportTaskWizard_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
     End Sub
 
@@ -172,7 +172,7 @@ Public Class frmExportTaskWizard
         End If
     End Sub
 
-    Private Sub SaveFileDialog1_FileOk(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles dlgSaveDumpFile.FileOk
+    Private Sub dlgSaveDumpFile_FileOk(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles dlgSaveDumpFile.FileOk
 
     End Sub
 
