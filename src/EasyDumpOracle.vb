@@ -65,11 +65,9 @@ Public Class EasyDumpOracle
                 intSize = fInfo.Length / 1024
                 objlistitem.SubItems.Add(intSize)
             Else
-                intSize = 0
                 objlistitem.SubItems.Add("A new file")
             End If
         End If
-        strPath = "'"
         strPath = strValue
         ' This keeps everything up to and including the last backslash. For example,
         ' "C:\dumps\full.dmp" becomes "C:\dumps\". A name with no backslash gives InStrRev = 0 and
@@ -113,8 +111,8 @@ Public Class EasyDumpOracle
             Dim strFromUser As String = ""
             Dim strToUser As String = ""
             Dim strTaskExeName As String = ""
-            Dim strFilter As String = ""
-            Dim strDumpFilename As String = ""
+            Dim strDumpFileName As String = ""
+            Dim strDumpFolder As String = ""
             ' Iata constantele de executie ale PROCESULUI
             Dim intIS_Grants As Integer = 0
             Dim intIS_Indexes As Integer = 0
@@ -134,16 +132,15 @@ Public Class EasyDumpOracle
                     strTaskInstance = g_arr_EdoTask(nLoop).edotsk_TaskInstance
                     strTaskFileName = g_arr_EdoTask(nLoop).edotsk_TaskFileName
                     ' Aflam path-ul catre dump, dupa care mutam in acel path, de unde rulam actiunea
-                    strDumpFilename = strTaskFileName
-                    strDumpFilename = Strings.Left(strDumpFilename, InStrRev(strDumpFilename, "\"))
+                    strDumpFolder = strTaskFileName
+                    strDumpFolder = Strings.Left(strDumpFolder, InStrRev(strDumpFolder, "\"))
                     ' ChDir changes the current directory of the whole application. The tool is
                     ' started without a WorkingDirectory, so it inherits this folder, and the bare
                     ' file name passed as file= resolves inside it.
-                    ChDir(strDumpFilename)
+                    ChDir(strDumpFolder)
 
-                    strFilter = ""
                     'Aflam Filtrele
-                    strFilter = System.IO.Path.GetFileName(strTaskFileName)
+                    strDumpFileName = System.IO.Path.GetFileName(strTaskFileName)
                     strFromUser = g_arr_EdoTask(nLoop).edotsk_TaskFromUser
                     strToUser = g_arr_EdoTask(nLoop).edotsk_TaskToUser
                     intIS_Grants = g_arr_EdoTask(nLoop).edotsk_IsGrants
@@ -213,7 +210,7 @@ Public Class EasyDumpOracle
                                                       + strIS_Constraints _
                                                       + strIS_Triggers _
                                                       + strTaskParFile_param _
-                                                      + " file=" + Chr(34) + strFilter + Chr(34)
+                                                      + " file=" + Chr(34) + strDumpFileName + Chr(34)
 
             Else
                 Dim strFromUserParam As String = ""
@@ -228,7 +225,7 @@ Public Class EasyDumpOracle
                 EDOMainProcess.StartInfo.Arguments = " " + strUserName + "/" + strUserPass + "@" + strTaskInstance _
                                                       + strFromUserParam _
                                                       + strToUserParam _
-                                                      + " file=" + Chr(34) + strFilter + Chr(34)
+                                                      + " file=" + Chr(34) + strDumpFileName + Chr(34)
             End If
 
             SetText(strTaskExeName + EDOMainProcess.StartInfo.Arguments.Replace("/" + strUserPass + "@", "/*****@") + vbNewLine)
@@ -276,10 +273,10 @@ Public Class EasyDumpOracle
     ''' This returns False once ReadLine gives Nothing at the end of the stream. On every other
     ''' call, s holds the line without its newline.
     ''' </summary>
-    Protected Shared Function ReadOutput(ByVal stdout As IO.StreamReader, _
+    Protected Shared Function ReadOutput(ByVal objStream As IO.StreamReader, _
   ByRef s As String) As Boolean
-        s = stdout.ReadLine()
-        Return (s Is Nothing) = False
+        s = objStream.ReadLine()
+        Return s IsNot Nothing
     End Function
 
     'Delegate pentru a actualiza taskurile running
@@ -305,7 +302,6 @@ Public Class EasyDumpOracle
                 ' subitem, which requires a non-empty dump file name.
                 objlistitem.SubItems.Item(2).Text = intSize
             Else
-                intSize = 0
                 objlistitem.SubItems.Item(2).Text = "0"
             End If
 
